@@ -21,7 +21,7 @@ Public Class Form1
     Dim CosTheta As Double
     Dim SinPhi As Double
     Dim CosPhi As Double
-    Private Sub Form_Load()
+    Private Sub Form_Load() Handles MyBase.Load
         g = PictureBox1.CreateGraphics()
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
