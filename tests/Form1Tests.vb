@@ -17,18 +17,13 @@ Public Class Form1Tests
         Assert.Equal(GetType(Form1), GetType(Form1).Assembly.EntryPoint.DeclaringType)
     End Sub
 
-    <Fact>
-    Public Sub WaveCharacteristicsShowsDepthToLength()
+    ' 波浪特性 (Button1) and 波動顯示 (Button2) both fill d/L before drawing
+    <Theory>
+    <InlineData("Button1")>
+    <InlineData("Button2")>
+    Public Sub DrawButtonShowsDepthToLength(buttonName As String)
         Dim f As Form1 = ExampleForm()
-        CType(f.Controls("Button1"), Button).PerformClick()
-        Assert.Equal("0.205", f.Controls("dL").Text)
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub WaveAnimationShowsDepthToLength()
-        Dim f As Form1 = ExampleForm()
-        CType(f.Controls("Button2"), Button).PerformClick()
+        CType(f.Controls(buttonName), Button).PerformClick()
         Assert.Equal("0.205", f.Controls("dL").Text)
         f.Close()
     End Sub
