@@ -21,6 +21,8 @@ Public Class Form1
     Dim CosTheta As Double
     Dim SinPhi As Double
     Dim CosPhi As Double
+    ' Counts the animations started; only the latest one goes on.
+    Dim animation As Integer
     Private Sub Form_Load() Handles MyBase.Load
         g = PictureBox1.CreateGraphics()
     End Sub
@@ -39,6 +41,8 @@ Public Class Form1
         Dim Qxx(), Qyy() As Integer
 
 
+        ' The last draw's graphics is let go before a new one is made.
+        g.Dispose()
         ' Lines drawn through CreateGraphics are not kept, so any repaint of the box erases them.
         g = PictureBox1.CreateGraphics()
 
@@ -114,15 +118,14 @@ Public Class Form1
         CosPhi = Math.Cos(IPhii)
         STheta = Math.Sin(-IThetaa)
         CTheta = Math.Cos(-IThetaa)
-        ' The grid is 1-based, and index 0 is never written. With a 636 x 391 box and step 5, NN =
-        ' 127 and R = 78. The loops below fill i = 1..128 and j = 1..79, which the NN + 1 by R + 1
-        ' arrays hold.
-        NN = CInt(Width / Stepx)
-        R = CInt(Height / Stepy)
+        ' The grid is 1-based, and index 0 is never written. NN and R count the points that the
+        ' loops below fill: with a 636 x 391 box and step 5, i = 1..128 and j = 1..79.
+        NN = Width \ Stepx + 1
+        R = Height \ Stepy + 1
         ReDim Ssx(NN + 1, R + 1)
         ReDim Ssy(NN + 1, R + 1)
-        ReDim Qxx(NN * R)
-        ReDim Qyy(NN * R)
+        ReDim Qxx(Width)
+        ReDim Qyy(Width)
         time = 0.0
 RePoint:
         For ix = 0 To Width Step Stepx
@@ -144,7 +147,7 @@ RePoint:
                 yy = x * STheta + y * CTheta
 
                 Xe = -xx * SinTheta + yy * CosTheta
-                Ye = -xx * CosTheta * SinPhi - yy * SinTheta * CosPhi + retZ * SinPhi
+                Ye = -xx * CosTheta * CosPhi - yy * SinTheta * CosPhi + retZ * SinPhi
                 ' Le pushes the whole surface in front of the eye.
                 Ze = -xx * CosTheta * SinPhi - yy * SinTheta * SinPhi - retZ * CosPhi + Le
 
@@ -196,7 +199,7 @@ RePoint:
 
         ' Qyy starts at the bottom edge and Qxx at the top. This makes the first test in any
         ' column pass for any on-screen point.
-        For i = 0 To NN * R
+        For i = 0 To Width
             Qxx(i) = 0
             Qyy(i) = PictureBox1.Height
 
@@ -214,9 +217,13 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i, j + 1)
                     y2 = Ssy(i, j + 1)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(i) = y2
-                        Qxx(i) = y2
+                    ' A point off the box has no horizon column: its line is drawn and the box clips
+                    ' it. Else it shows above Qyy or below Qxx, the highest and lowest points so far.
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
 
@@ -232,9 +239,11 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i + 1, j)
                     y2 = Ssy(i + 1, j)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(j) = y2
-                        Qxx(j) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -249,14 +258,21 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i, j + 1)
                     y2 = Ssy(i, j + 1)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(i) = y2
-                        Qxx(i) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
 
                 Next
             Next
+            ' The direction lines get fresh horizons, or the crest lines would hide them all.
+            For i = 0 To Width
+                Qxx(i) = 0
+                Qyy(i) = PictureBox1.Height
+            Next i
             For j = 1 To R
                 For i = 1 To NN - 1
                     Dim x1, y1, x2, y2 As Integer
@@ -264,9 +280,11 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i + 1, j)
                     y2 = Ssy(i + 1, j)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(j) = y2
-                        Qxx(j) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -311,6 +329,7 @@ RePoint:
         Dim Ssx(,), Ssy(,) As Integer
         Dim Qxx(), Qyy() As Integer
 
+        g.Dispose()
         g = PictureBox1.CreateGraphics()
 
         Stepx = Integer.Parse(Xdis.Text)
@@ -376,13 +395,15 @@ RePoint:
         CosPhi = Math.Cos(IPhii)
         STheta = Math.Sin(-IThetaa)
         CTheta = Math.Cos(-IThetaa)
-        NN = CInt(Width / Stepx)
-        R = CInt(Height / Stepy)
+        NN = Width \ Stepx + 1
+        R = Height \ Stepy + 1
         ReDim Ssx(NN + 1, R + 1)
         ReDim Ssy(NN + 1, R + 1)
-        ReDim Qxx(NN * R)
-        ReDim Qyy(NN * R)
+        ReDim Qxx(Width)
+        ReDim Qyy(Width)
         time = 0.0
+        animation += 1
+        Dim thisAnimation As Integer = animation
 ' The animation returns here on every frame.
 RePoint:
         For ix = 0 To Width Step Stepx
@@ -400,7 +421,7 @@ RePoint:
                 yy = x * STheta + y * CTheta
 
                 Xe = -xx * SinTheta + yy * CosTheta
-                Ye = -xx * CosTheta * SinPhi - yy * SinTheta * CosPhi + retZ * SinPhi
+                Ye = -xx * CosTheta * CosPhi - yy * SinTheta * CosPhi + retZ * SinPhi
                 Ze = -xx * CosTheta * SinPhi - yy * SinTheta * SinPhi - retZ * CosPhi + Le
 
                 Sx = CInt(Sx0 + Ls * Xe / Ze)
@@ -443,7 +464,7 @@ RePoint:
             g.DrawLine(pen, x1, y1, x2, y2)
         Next
 
-        For i = 0 To NN * R
+        For i = 0 To Width
             Qxx(i) = 0
             Qyy(i) = PictureBox1.Height
 
@@ -458,9 +479,11 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i, j + 1)
                     y2 = Ssy(i, j + 1)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(i) = y2
-                        Qxx(i) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
 
@@ -476,9 +499,11 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i + 1, j)
                     y2 = Ssy(i + 1, j)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(j) = y2
-                        Qxx(j) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -493,14 +518,21 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i, j + 1)
                     y2 = Ssy(i, j + 1)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(i) = y2
-                        Qxx(i) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
 
                 Next
             Next
+            ' The direction lines get fresh horizons, or the crest lines would hide them all.
+            For i = 0 To Width
+                Qxx(i) = 0
+                Qyy(i) = PictureBox1.Height
+            Next i
             For j = 1 To R
                 For i = 1 To NN - 1
                     Dim x1, y1, x2, y2 As Integer
@@ -508,9 +540,11 @@ RePoint:
                     y1 = Ssy(i, j)
                     x2 = Ssx(i + 1, j)
                     y2 = Ssy(i + 1, j)
-                    If y2 < Qyy(x2) Or y2 > Qxx(x2) Then
-                        Qyy(j) = y2
-                        Qxx(j) = y2
+                    If x2 < 0 Or x2 > Width Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf y2 < Qyy(x2) Or y2 > Qxx(x2) Then
+                        Qyy(x2) = Math.Min(Qyy(x2), y2)
+                        Qxx(x2) = Math.Max(Qxx(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -521,6 +555,8 @@ RePoint:
         ' The delay sets the 500 ms frame interval, and the clear erases the previous frame before
         ' the next one is drawn.
         Await Task.Delay(500)
+        ' A later click of this button, or closing the form, ends this animation.
+        If thisAnimation <> animation Or IsDisposed Then Exit Sub
         g.Clear(SystemColors.Control)
 
 
