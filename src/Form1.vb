@@ -70,25 +70,18 @@ Public Class Form1
         Dim Wave As New Wave
         Wave.Newton(Depthh, It1)
         Dim k1 As Double = Wave.k
-        Dim L1 As Double = Wave.L
         Dim C1 As Double = Wave.C
-        Dim Cg1 As Double = Wave.Cg
         Dim kd1 As Double = Wave.kd
         ' Newton3 takes kd1, k1 and C1 from the Newton call just above. Wave keeps only the latest
         ' results, so every value must be read before Newton runs for wave 2.
         Wave.Newton3(wh1, It1, kd1, k1, C1)
-        Dim C13 As Double = Wave.C3
         Dim L13 As Double = Wave.L3
         dL.Text = (Depthh / L13).ToString("f3")
         Wave.Newton(Depthh, It2)
         Dim k2 As Double = Wave.k
-        Dim L2 As Double = Wave.L
         Dim C2 As Double = Wave.C
-        Dim Cg2 As Double = Wave.Cg
         Dim kd2 As Double = Wave.kd
         Wave.Newton3(wh2, It2, kd2, k2, C2)
-        Dim C23 As Double = Wave.C3
-        Dim L23 As Double = Wave.L3
         ' This overwrites the wave-1 value set above, so the box ends up showing d/L3 for wave 2
         ' only.
         dL.Text = (Depthh / Wave.L3).ToString("f3")
@@ -354,23 +347,16 @@ RePoint:
         Dim Wave As New Wave
         Wave.Newton(Depthh, It1)
         Dim k1 As Double = Wave.k
-        Dim L1 As Double = Wave.L
         Dim C1 As Double = Wave.C
-        Dim Cg1 As Double = Wave.Cg
         Dim kd1 As Double = Wave.kd
         Wave.Newton3(wh1, It1, kd1, k1, C1)
-        Dim C13 As Double = Wave.C3
         Dim L13 As Double = Wave.L3
         dL.Text = (Depthh / L13).ToString("f3")
         Wave.Newton(Depthh, It2)
         Dim k2 As Double = Wave.k
-        Dim L2 As Double = Wave.L
         Dim C2 As Double = Wave.C
-        Dim Cg2 As Double = Wave.Cg
         Dim kd2 As Double = Wave.kd
         Wave.Newton3(wh2, It2, kd2, k2, C2)
-        Dim C23 As Double = Wave.C3
-        Dim L23 As Double = Wave.L3
         dL.Text = (Depthh / Wave.L3).ToString("f3")
 
 
