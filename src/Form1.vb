@@ -35,7 +35,6 @@ Public Class Form1
         Dim Depthh As Double
         Dim It1, wh1, incident1, phase1 As Double
         Dim It2, wh2, incident2, phase2 As Double
-        Dim dt As Double
         Dim NN, R As Integer
         Dim Ssx(,), Ssy(,) As Integer
         Dim Qxx(), Qyy() As Integer
@@ -63,8 +62,6 @@ Public Class Form1
         wh2 = Double.Parse(Wheight2.Text)
         phase2 = Double.Parse(Phasee2.Text)
         incident2 = Double.Parse(Me.Incident2.Text)
-        ' Here dt only sets the animation step. This handler draws one frame at time 0.
-        dt = It1 / 32.0
 
 
         Dim Wave As New Wave
@@ -120,7 +117,6 @@ Public Class Form1
         ReDim Qxx(Width)
         ReDim Qyy(Width)
         time = 0.0
-RePoint:
         For ix = 0 To Width Step Stepx
             i = 1.0 + ix / Stepx
             ' x and y are centred so the middle of the box is the origin. x falls as ix rises,
